@@ -220,7 +220,7 @@ Public Class Blackjack
         ' hand.
         For a = 0 To 20
             DealerCards(a) = Nothing
-            For b = 0 To SplitHands - 1
+            For b = 0 To PlayerCards.GetUpperBound(0)
                 PlayerCards(b, a) = Nothing
             Next
         Next
@@ -266,6 +266,7 @@ Public Class Blackjack
                 DealerCards(1) = c
                 DealerCards(1).Visible = True
                 AddHistory(c, "Dlr")
+                dtot = DealerTotal(1)
                 If dtot < 21 Then
                     Payout = Bet * (1 + BlackjackPayout)
                 Else
@@ -332,26 +333,26 @@ Public Class Blackjack
         AddHistory(c, "You")
 
         tot = PlayerTotal(Hand)
-        ' Only the last hand raises HandComplete. Stand then either moves on to the next split
-        ' hand or stops the dealer, because HandOver is set.
+        ' A single hand ends here, and Stand then stops the dealer, because HandOver is set. After
+        ' a split, Stand either moves on to the next hand or plays the dealer and settles each
+        ' hand.
         If tot > 21 Then
             Payout = 0
-            If Hand = NumHands - 1 Then
+            If NumHands = 1 Then
+                HandOver = True
+                RaiseEvent HandComplete(Payout)
+            End If
+            Stand(Hand)
+        ElseIf slot + 1 >= CharlieCount Then
+            ' A hand that reaches CharlieCount cards without busting wins. With the default of 21
+            ' this never happens, since 21 cards always bust.
+            Payout = 2 * Bet
+            If NumHands = 1 Then
                 HandOver = True
                 RaiseEvent HandComplete(Payout)
             End If
             Stand(Hand)
         ElseIf tot = 21 Then
-            Stand(Hand)
-
-        ElseIf slot >= CharlieCount Then
-            ' A hand that reaches CharlieCount + 1 cards without busting returns its stake. With
-            ' the default of 21 this never happens, since slot tops out at 20.
-            Payout = Bet
-            If Hand = NumHands - 1 Then
-                HandOver = True
-                RaiseEvent HandComplete(Payout)
-            End If
             Stand(Hand)
         End If
     End Sub
@@ -393,6 +394,8 @@ Public Class Blackjack
             AddHistory(c, "Dlr")
 
         End If
+        ' The dealer turns the hole card up when it plays.
+        If Not HandOver Then DealerCards(1).Visible = True
 
         ' Without an argument, DealerTotal counts only face-up cards.
         Do While DealerTotal() < 17 And Not HandOver
@@ -456,27 +459,19 @@ Public Class Blackjack
 
         If Not HandOver Then
 
-            ' d includes the hole card. A dealer bust or a lower dealer total pays 2 * Bet, a tie
-            ' returns Bet, and a higher dealer total pays 0.
-            Dim d, p As Integer
+            ' d includes the hole card. Each hand is settled on its own at Bet and added into the
+            ' single Payout: a bust pays 0 and a Charlie 2 * Bet; otherwise a dealer bust or a lower
+            ' dealer total pays 2 * Bet, a tie returns Bet, and a higher dealer total pays 0.
+            Dim d, p, h As Integer
             d = DealerTotal(1)
-            p = PlayerTotal(Hand)
-
-            If d > 21 Then
-                Payout = 2 * Bet
-            ElseIf d > p Then
-                Payout = 0
-            ElseIf d = p Then
-                Payout = Bet
-            Else
-                Payout = 2 * Bet
-            End If
-
-            ' Only the hand just before this one is also settled, at the same Bet, and its result
-            ' is added into the single Payout.
-            If Hand > 0 Then
-                p = PlayerTotal(Hand - 1)
-                If d > 21 Then
+            Payout = 0
+            For h = 0 To Hand
+                p = PlayerTotal(h)
+                If p > 21 Then
+                    Payout += 0
+                ElseIf PlayerCards(h, CharlieCount - 1) IsNot Nothing Then
+                    Payout += 2 * Bet
+                ElseIf d > 21 Then
                     Payout += 2 * Bet
                 ElseIf d > p Then
                     Payout += 0
@@ -485,7 +480,7 @@ Public Class Blackjack
                 Else
                     Payout += 2 * Bet
                 End If
-            End If
+            Next
 
             HandOver = True
             RaiseEvent HandComplete(Payout)
@@ -518,10 +513,9 @@ Public Class Blackjack
         ' hand is then refilled by Hit.
         PlayerCards((HandNum + 1), 0) = PlayerCards(HandNum, 1)
         PlayerCards(HandNum, 1) = Nothing
-        Hit(HandNum)
-        ' NumHands rises after the Hit, so during that Hit the current hand is still treated as
-        ' the last one.
+        ' NumHands rises before the Hit, so a 21 on the current hand moves play on to the new hand.
         NumHands += 1
+        Hit(HandNum)
 
 
     End Sub

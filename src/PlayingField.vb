@@ -161,6 +161,9 @@ Public Class PlayingField
 
     Private Sub btnSplit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplit.Click
         If CheckAction("Split") Then
+            ' The new hand is staked like the first: another lblBet amount is deducted.
+            lblMoney.Text = CDbl(lblMoney.Text) - CDbl(lblBet.Text)
+            lblMoney2.Text = CDbl(lblMoney.Text).ToString("$#,###,##0.00")
             BJ.Split()
             ShowCards()
             ' Set after ShowCards so SetButtons does not turn surrender back on.
@@ -583,7 +586,8 @@ Public Class PlayingField
             ' 21 is the value used when there is no Charlie rule.
             BJ.CharlieCount = 21
         Else
-            BJ.CharlieCount = CInt(FE.Charlie)
+            ' Only the first character is read, as for Decks: "5 Cards" gives 5.
+            BJ.CharlieCount = Integer.Parse(FE.Charlie.Substring(0, 1))
         End If
         ' Only the first character is read, for example "6 Decks" gives 6. The cut card is 40
         ' cards per deck, so 6 decks gives 240 of 312.

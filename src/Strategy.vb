@@ -13,9 +13,10 @@ Public Class Strategy
             Dim da As SqlCeDataAdapter
             Dim ds As New DataSet
             da = New SqlCeDataAdapter()
-            Dim dbPath As String = Path.GetDirectoryName(Assembly.GetCallingAssembly().GetName().CodeBase)
+            ' CodeBase is a file: URI, so its local path names the calling assembly's file.
+            Dim dbPath As String = Path.GetDirectoryName(New Uri(Assembly.GetCallingAssembly().GetName().CodeBase).LocalPath)
             ' The database file is looked for beside the calling assembly.
-            conn = New SqlCeConnection("Data Source=" & dbPath & "\BasicStrategy.sdf;Password=")
+            conn = New SqlCeConnection("Data Source=" & Path.Combine(dbPath, "BasicStrategy.sdf") & ";Password=")
             cmd.Connection = conn
             cmd.CommandText = "select * from strategy where decks=@decks"
             ' cmd is reused across calls, so earlier parameters must go first.

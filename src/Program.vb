@@ -1,0 +1,11 @@
+''' <summary>
+''' Starts the table. Forms filled the handheld's screen, so the table is given the screen's working
+''' area, which holds also where no window manager maximizes it.
+''' </summary>
+Module Program
+    Sub Main()
+        PlayingField.StartPosition = FormStartPosition.Manual
+        PlayingField.Bounds = Screen.PrimaryScreen.WorkingArea
+        Application.Run(PlayingField)
+    End Sub
+End Module
