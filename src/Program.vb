@@ -4,6 +4,8 @@
 ''' </summary>
 Module Program
     Sub Main()
+        ' The handheld's Tahoma, at a size whose captions Mono draws inside the 16-pixel buttons.
+        PlayingField.Font = New Font("Tahoma", 8.0!)
         PlayingField.StartPosition = FormStartPosition.Manual
         PlayingField.Bounds = Screen.PrimaryScreen.WorkingArea
         Application.Run(PlayingField)
