@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Starts the table. Forms filled the handheld's screen, so the table is given the screen's working
-''' area, which holds also where no window manager maximizes it.
+''' area; unlike a maximized WindowState, this also holds where no window manager runs.
 ''' </summary>
 Module Program
     Sub Main()

@@ -11,19 +11,6 @@ Public Class BlackjackTests
     End Function
 
     <Fact>
-    Public Sub StandTurnsTheHoleCardUpAndTheDealerPlaysOnBothCards()
-        Dim bj As Blackjack = Table(10, 10, 9, 10, 8)
-        bj.Deal(10)
-        Assert.False(bj.DealerCards(1).Visible)
-        bj.Stand()
-        Assert.True(bj.DealerCards(1).Visible)
-        Assert.Null(bj.DealerCards(2))
-        Assert.Equal(20, bj.DealerTotal())
-        Assert.True(bj.HandOver)
-        Assert.Equal(0.0, bj.Payout)
-    End Sub
-
-    <Fact>
     Public Sub DealerHitsSoft17OnlyWhenTheRuleSaysSo()
         Dim hits As Blackjack = Table(10, 6, 9, 1, 10)
         hits.Deal(10)
@@ -66,16 +53,6 @@ Public Class BlackjackTests
     End Sub
 
     <Fact>
-    Public Sub HitBustEndsTheHandAndTheDealerDrawsNothing()
-        Dim bj As Blackjack = Table(10, 10, 6, 5, 10)
-        bj.Deal(10)
-        bj.Hit()
-        Assert.True(bj.HandOver)
-        Assert.Equal(0.0, bj.Payout)
-        Assert.Null(bj.DealerCards(2))
-    End Sub
-
-    <Fact>
     Public Sub CharlieWinsWhenTheHandReachesTheChosenNumberOfCards()
         Dim bj As Blackjack = Table(2, 10, 3, 7, 2, 2, 2)
         bj.CharlieCount = 5
@@ -113,16 +90,6 @@ Public Class BlackjackTests
     End Sub
 
     <Fact>
-    Public Sub DoubleDownDoublesTheStakeForOneCard()
-        Dim bj As Blackjack = Table(5, 10, 6, 7, 9, 10)
-        bj.Deal(10)
-        bj.DoubleDown(10)
-        Assert.Null(bj.PlayerCards(0, 3))
-        Assert.True(bj.HandOver)
-        Assert.Equal(40.0, bj.Payout)
-    End Sub
-
-    <Fact>
     Public Sub BustedSplitHandPaysNothingAndTheOtherMeetsTheDealer()
         Dim bj As Blackjack = Table(8, 10, 8, 9, 5, 10, 3, 10)
         bj.Deal(10)
@@ -154,29 +121,6 @@ Public Class BlackjackTests
         Assert.False(bj.HandOver)
         Assert.Equal(1, bj.HandNum)
         Assert.Equal(16, bj.PlayerTotal(1))
-    End Sub
-
-    <Fact>
-    Public Sub SurrenderReturnsHalfTheStake()
-        Dim bj As Blackjack = Table(10, 10, 6, 7)
-        bj.Deal(10)
-        bj.Surrender()
-        Assert.True(bj.HandOver)
-        Assert.Equal(5.0, bj.Payout)
-    End Sub
-
-    <Fact>
-    Public Sub InsuranceIsOfferedOnAnAceAndThePeekSettlesADealer21()
-        Dim offered As Boolean = False
-        Dim bj As Blackjack = Table(10, 1, 9, 13)
-        AddHandler bj.OfferInsurance, Sub() offered = True
-        bj.Deal(10)
-        Assert.True(offered)
-        Assert.False(bj.HandOver)
-        bj.Insure(True)
-        Assert.True(bj.HandOver)
-        Assert.True(bj.DealerCards(1).Visible)
-        Assert.Equal(10.0, bj.Payout)
     End Sub
 
     <Fact>

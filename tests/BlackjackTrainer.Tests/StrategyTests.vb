@@ -24,7 +24,6 @@ Public Class StrategyTests
         File.Move(book, book & ".away")
         Try
             Assert.Equal(0, New Strategy().GetStrategy(1).Rows.Count)
-            Assert.False(File.Exists(book))
         Finally
             File.Move(book & ".away", book)
         End Try

@@ -69,6 +69,7 @@ Public Class TableTests
                         Assert.Equal("You Lose", table.lblInfo.Text)
                         Assert.Equal("$995.00", table.lblMoney2.Text)
                         Assert.True(table.btnDeal.Enabled)
+                        Assert.Null(table.BJ.DealerCards(2))
                     End Sub)
     End Sub
 
@@ -76,12 +77,14 @@ Public Class TableTests
     Public Sub StandShowsTheDealersHandAndSettles()
         OnNewThread(Sub()
                         Dim table As PlayingField = OpenTable()
-                        Stack(table.BJ.Game, 10, 10, 9, 7)
+                        Stack(table.BJ.Game, 10, 10, 9, 10, 8)
                         table.btnDeal.PerformClick()
                         table.btnStand.PerformClick()
-                        Assert.Equal("17", table.lblDT.Text)
-                        Assert.Equal("You Win", table.lblInfo.Text)
-                        Assert.Equal("$1,005.00", table.lblMoney2.Text)
+                        Assert.True(table.BJ.DealerCards(1).Visible)
+                        Assert.Null(table.BJ.DealerCards(2))
+                        Assert.Equal("20", table.lblDT.Text)
+                        Assert.Equal("You Lose", table.lblInfo.Text)
+                        Assert.Equal("$995.00", table.lblMoney2.Text)
                     End Sub)
     End Sub
 
@@ -92,6 +95,7 @@ Public Class TableTests
                         Stack(table.BJ.Game, 5, 10, 6, 7, 10)
                         table.btnDeal.PerformClick()
                         table.btnDblDown.PerformClick()
+                        Assert.Null(table.BJ.PlayerCards(0, 3))
                         Assert.Equal("You Win", table.lblInfo.Text)
                         Assert.Equal("$1,010.00", table.lblMoney2.Text)
                     End Sub)
@@ -133,6 +137,7 @@ Public Class TableTests
                         Assert.False(table.btnHit.Enabled)
                         table.btnInsYes.PerformClick()
                         Assert.False(table.btnInsYes.Visible)
+                        Assert.True(table.BJ.DealerCards(1).Visible)
                         Assert.Equal("$997.50", table.lblMoney2.Text)
                         Assert.True(table.btnDeal.Enabled)
                     End Sub)
