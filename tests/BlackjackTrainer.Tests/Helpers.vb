@@ -38,13 +38,16 @@ Module Helpers
     End Sub
 
     ''' <summary>
-    ''' Shows the table as Sub Main does, with its Load, and returns it.
+    ''' Shows a new table on a thread of its own, with its Load as Sub Main shows it, and runs body
+    ''' on it.
     ''' </summary>
-    Public Function OpenTable() As BlackjackTrainer.PlayingField
-        Dim table As BlackjackTrainer.PlayingField = Screens.PlayingField
-        table.Show()
-        Return table
-    End Function
+    Public Sub AtTable(ByVal body As Action(Of PlayingField))
+        OnNewThread(Sub()
+                        Dim table As PlayingField = Screens.PlayingField
+                        table.Show()
+                        body(table)
+                    End Sub)
+    End Sub
 
     ''' <summary>
     ''' Puts cards of the given values on top of the shoe, in the order Draw hands them out (1 is

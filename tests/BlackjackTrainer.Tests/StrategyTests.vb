@@ -31,8 +31,7 @@ Public Class StrategyTests
 
     <Fact>
     Public Sub ShowBasicGivesTheBooksMoveForTheDealtHand()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         table.FE.Assist = "Show Basic"
                         For Each hand As KeyValuePair(Of String, Integer()) In New Dictionary(Of String, Integer()) From {
                                 {"Stand", {10, 6, 6, 9}},
@@ -49,8 +48,7 @@ Public Class StrategyTests
 
     <Fact>
     Public Sub ForceBasicRefusesAnyOtherMove()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         table.FE.Assist = "Force Basic"
                         Stack(table.BJ.Game, 10, 6, 6, 9)
                         table.btnDeal.PerformClick()
@@ -62,8 +60,7 @@ Public Class StrategyTests
 
     <Fact>
     Public Sub WarnNonBasicAsksBeforeAnotherMove()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         table.FE.Assist = "Warn Non-Basic"
                         Stack(table.BJ.Game, 10, 6, 6, 9, 2)
                         table.btnDeal.PerformClick()

@@ -29,8 +29,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub BetButtonsStepTheBetWithinTheMoney()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         table.btnBetUp.PerformClick()
                         Assert.Equal("$25.00", table.lblBet2.Text)
                         table.btnBetUp.PerformClick()
@@ -46,8 +45,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub DealTakesTheBetAndShowsTheTotals()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         Stack(table.BJ.Game, 10, 10, 9, 7)
                         table.btnDeal.PerformClick()
                         Assert.Equal("$995.00", table.lblMoney2.Text)
@@ -61,8 +59,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub HitBustLosesTheHand()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         Stack(table.BJ.Game, 10, 10, 6, 7, 10)
                         table.btnDeal.PerformClick()
                         table.btnHit.PerformClick()
@@ -75,8 +72,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub StandShowsTheDealersHandAndSettles()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         Stack(table.BJ.Game, 10, 10, 9, 10, 8)
                         table.btnDeal.PerformClick()
                         table.btnStand.PerformClick()
@@ -90,8 +86,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub DoubleDownTakesASecondStake()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         Stack(table.BJ.Game, 5, 10, 6, 7, 10)
                         table.btnDeal.PerformClick()
                         table.btnDblDown.PerformClick()
@@ -103,8 +98,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub SplitStakesTheNewHandLikeTheFirst()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         Stack(table.BJ.Game, 8, 10, 8, 7, 10, 10)
                         table.btnDeal.PerformClick()
                         table.btnSplit.PerformClick()
@@ -117,8 +111,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub SurrenderGivesBackHalfTheBet()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         Stack(table.BJ.Game, 10, 10, 6, 7)
                         table.btnDeal.PerformClick()
                         table.btnSurrender.PerformClick()
@@ -128,8 +121,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub InsuranceAsksYesOrNoAndThePeekSettles()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         Stack(table.BJ.Game, 10, 1, 9, 13)
                         table.btnDeal.PerformClick()
                         Assert.Contains("Insurance?", table.lblInfo.Text)
@@ -145,8 +137,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub OptionsSaveKeepsTheRulesAndGameNewAppliesThem()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         table.MenuItem2.PerformClick()
                         Dim options As Options = Screens.Options
                         Assert.True(options.Visible)
@@ -177,8 +168,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub HelpScreensOpenWithTheirTextAndOkGoesBack()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         Dim screensByItem As New Dictionary(Of MenuItem, Func(Of Form)) From {
                             {table.MenuItem8, Function() Screens.Intro},
                             {table.MenuItem9, Function() Screens.Basic},
@@ -200,8 +190,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub HistoryShowsTheCurrentGamesCardsAndActions()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         Stack(table.BJ.Game, 10, 10, 9, 7)
                         table.btnDeal.PerformClick()
                         table.btnStand.PerformClick()
@@ -223,8 +212,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub TrackDeckCountsThePassedAndTheLeftCards()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         table.FE.Assist = "Track Deck"
                         Stack(table.BJ.Game, 10, 9, 2, 1)
                         table.btnDeal.PerformClick()
@@ -234,8 +222,7 @@ Public Class TableTests
 
     <Fact>
     Public Sub GameIsOverWhenTheMoneyLeftIsUnderTheLowestBet()
-        OnNewThread(Sub()
-                        Dim table As PlayingField = OpenTable()
+        AtTable(Sub(table As PlayingField)
                         table.lblMoney.Text = "5"
                         Stack(table.BJ.Game, 10, 10, 6, 7, 10)
                         table.btnDeal.PerformClick()
