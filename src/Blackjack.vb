@@ -43,6 +43,10 @@ Public Class Blackjack
     ''' a win 20, and a blackjack at 1.5 pays 25.
     ''' </summary>
     Public Bet, Payout As Double
+    ''' <summary>
+    ''' The extra stake of a hand doubled after a split. Bet stays the stake of every other hand.
+    ''' </summary>
+    Public DoubledBet(4) As Double
     Public HandOver As Boolean = False
     Public HandNum As Integer = 0
     Public History As DataTable
@@ -104,7 +108,8 @@ Public Class Blackjack
         If OK = True Then
             Insurance = Bet / 2
 
-            ' With a late second card there is no hole card yet, so nothing can be settled here.
+            ' With a late second card there is no hole card yet, so Stand settles it after the late
+            ' card.
             If Not DealerLateCard2 Then
                 ' Passing 1 counts the face-down hole card as well.
                 If DealerTotal(1) = 21 Then
@@ -228,6 +233,7 @@ Public Class Blackjack
         HandOver = False
         NumHands = 1
         Bet = betAmt
+        ReDim DoubledBet(4)
         ' start dealing
         ' call shoe get card
 
@@ -254,6 +260,7 @@ Public Class Blackjack
 
         HandNum = 0
         Payout = 0
+        Insurance = 0
         Dim dtot, ptot As Integer
         ptot = PlayerTotal(0)
         ' This total includes the hole card, so it is the dealer's true two-card total.
@@ -303,7 +310,7 @@ Public Class Blackjack
                     RaiseEvent OfferInsurance()
                 End If
             Else
-                ' The hole card does not exist yet, so Insure will resolve nothing in this mode.
+                ' The hole card does not exist yet, so Stand settles the insurance in this mode.
                 If DealerLateCard2 And DealerCards(0).PointValue = 1 Then
                     RaiseEvent OfferInsurance()
 
@@ -358,15 +365,15 @@ Public Class Blackjack
     End Sub
 
     ''' <summary>
-    ''' betAmt is added to the single Bet shared by all hands. Exactly one card is then drawn before
-    ''' the hand stands.
+    ''' betAmt is added to Bet for a single hand, and to the hand's DoubledBet after a split. Exactly
+    ''' one card is then drawn and the hand stands, unless Hit already stood it on 21 or a bust.
     ''' </summary>
     Public Overloads Sub DoubleDown(ByVal betAmt As Double, Optional ByVal Hand As Integer = 0)
-        Bet += betAmt
+        If NumHands = 1 Then Bet += betAmt Else DoubledBet(Hand) = betAmt
         AddAction("DD", "You")
 
         Hit(Hand)
-        Stand(Hand)
+        If HandNum = Hand Then Stand(Hand)
     End Sub
 
     Public Sub Stand(Optional ByVal Hand As Integer = 0)
@@ -392,7 +399,13 @@ Public Class Blackjack
             DealerCards(1) = c
             DealerCards(1).Visible = True
             AddHistory(c, "Dlr")
-
+            ' Insurance is settled as the peek settles it when the late card makes 21.
+            If Insurance > 0 And DealerTotal(1) = 21 Then
+                Payout = Bet
+                If PlayerTotal() = 21 Then Payout = 2 * Bet
+                HandOver = True
+                RaiseEvent HandComplete(Payout)
+            End If
         End If
         ' The dealer turns the hole card up when it plays.
         If Not HandOver Then DealerCards(1).Visible = True
@@ -459,26 +472,29 @@ Public Class Blackjack
 
         If Not HandOver Then
 
-            ' d includes the hole card. Each hand is settled on its own at Bet and added into the
-            ' single Payout: a bust pays 0 and a Charlie 2 * Bet; otherwise a dealer bust or a lower
-            ' dealer total pays 2 * Bet, a tie returns Bet, and a higher dealer total pays 0.
+            ' d includes the hole card. Each hand is settled on its own at its stake, Bet plus its
+            ' DoubledBet, and added into the single Payout: a bust pays 0 and a Charlie twice the
+            ' stake; otherwise a dealer bust or a lower dealer total pays twice the stake, a tie
+            ' returns the stake, and a higher dealer total pays 0.
             Dim d, p, h As Integer
+            Dim stake As Double
             d = DealerTotal(1)
             Payout = 0
             For h = 0 To Hand
                 p = PlayerTotal(h)
+                stake = Bet + DoubledBet(h)
                 If p > 21 Then
                     Payout += 0
                 ElseIf PlayerCards(h, CharlieCount - 1) IsNot Nothing Then
-                    Payout += 2 * Bet
+                    Payout += 2 * stake
                 ElseIf d > 21 Then
-                    Payout += 2 * Bet
+                    Payout += 2 * stake
                 ElseIf d > p Then
                     Payout += 0
                 ElseIf d = p Then
-                    Payout += Bet
+                    Payout += stake
                 Else
-                    Payout += 2 * Bet
+                    Payout += 2 * stake
                 End If
             Next
 
@@ -509,9 +525,9 @@ Public Class Blackjack
 
         AddAction("Split", "You")
 
-        ' The second card of the current hand becomes the first card of the next hand. The current
-        ' hand is then refilled by Hit.
-        PlayerCards((HandNum + 1), 0) = PlayerCards(HandNum, 1)
+        ' The second card of the current hand becomes the first card of the next free hand. The
+        ' current hand is then refilled by Hit.
+        PlayerCards(NumHands, 0) = PlayerCards(HandNum, 1)
         PlayerCards(HandNum, 1) = Nothing
         ' NumHands rises before the Hit, so a 21 on the current hand moves play on to the new hand.
         NumHands += 1

@@ -30,6 +30,10 @@ Public Class PlayingField
         btnHit.Enabled = False
         btnStand.Enabled = False
         btnDblDown.Enabled = False
+        btnDeal.Enabled = False
+        btnBetUp.Enabled = False
+        btnBetDown.Enabled = False
+        btnResetBet.Enabled = False
     End Sub
     Private Sub btnInsYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsYes.Click
         btnInsYes.Visible = False
@@ -476,11 +480,15 @@ Public Class PlayingField
                 lblBet.Text = lblMoney.Text
                 lblBet2.Text = CDbl(lblBet.Text).ToString("$#,###,##0.00")
             End If
-            ' Below 5 only the message is shown. The deal buttons are not re-enabled.
-            If CDbl(lblBet.Text) < 5 Then
+            SetButtons(True)
+            ' Below 5 money left the game is over: the deal and bet buttons go off with the play
+            ' buttons until Game > New.
+            If CDbl(lblMoney.Text) < 5 Then
+                btnDeal.Enabled = False
+                btnBetUp.Enabled = False
+                btnBetDown.Enabled = False
+                btnResetBet.Enabled = False
                 MessageBox.Show("Game Over!")
-            Else
-                SetButtons(True)
             End If
         Else
             SetButtons(False)

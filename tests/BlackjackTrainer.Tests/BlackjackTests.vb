@@ -124,6 +124,57 @@ Public Class BlackjackTests
     End Sub
 
     <Fact>
+    Public Sub ResplitPairGoesToTheNextFreeHand()
+        Dim bj As Blackjack = Table(8, 10, 8, 7, 8, 2, 3, 10)
+        bj.Deal(5)
+        bj.Split()
+        bj.Split()
+        bj.Stand(bj.HandNum)
+        bj.Stand(bj.HandNum)
+        bj.Stand(bj.HandNum)
+        Assert.Equal({10, 11, 18}, {bj.PlayerTotal(0), bj.PlayerTotal(1), bj.PlayerTotal(2)})
+        Assert.Equal(10.0, bj.Payout)
+    End Sub
+
+    <Fact>
+    Public Sub DoubledSplitHandIsSettledAtTwiceTheStakeAndPlayMovesOn()
+        Dim first As Blackjack = Table(8, 6, 8, 10, 3, 10, 10, 9)
+        first.Deal(5)
+        first.Split()
+        first.DoubleDown(5, first.HandNum)
+        Assert.Equal(1, first.HandNum)
+        Assert.False(first.HandOver)
+        first.Stand(first.HandNum)
+        Assert.Equal(30.0, first.Payout)
+
+        Dim second As Blackjack = Table(8, 6, 8, 10, 10, 3, 9, 9)
+        second.Deal(5)
+        second.Split()
+        second.Stand(second.HandNum)
+        second.DoubleDown(5, second.HandNum)
+        Assert.Equal(30.0, second.Payout)
+    End Sub
+
+    <Fact>
+    Public Sub LateDrawSettlesTheInsuranceWhenTheLateCardMakesTwentyOne()
+        Dim bj As Blackjack = Table(10, 1, 7, 13, 10, 1, 6, 13, 9, 12, 8, 1)
+        bj.DealerLateCard2 = True
+        bj.Deal(5)
+        bj.Insure(True)
+        bj.Stand()
+        Assert.Equal(5.0, bj.Payout)
+
+        ' Insurance on a hand that busts before the late card is not carried into the next hand.
+        bj.Deal(5)
+        bj.Insure(True)
+        bj.Hit()
+        bj.Deal(5)
+        bj.Stand()
+        Assert.Equal(21, bj.DealerTotal())
+        Assert.Equal(0.0, bj.Payout)
+    End Sub
+
+    <Fact>
     Public Sub PassingTheCutCardReshufflesBeforeTheNextDeal()
         Dim shuffled As Boolean = False
         Dim bj As New Blackjack

@@ -126,7 +126,9 @@ Public Class TableTests
                         table.btnDeal.PerformClick()
                         Assert.Contains("Insurance?", table.lblInfo.Text)
                         Assert.True(table.btnInsYes.Visible)
-                        Assert.False(table.btnHit.Enabled)
+                        For Each button As Button In {table.btnHit, table.btnDeal, table.btnBetUp, table.btnBetDown, table.btnResetBet}
+                            Assert.False(button.Enabled, button.Text)
+                        Next
                         table.btnInsYes.PerformClick()
                         Assert.False(table.btnInsYes.Visible)
                         Assert.True(table.BJ.DealerCards(1).Visible)
@@ -221,14 +223,29 @@ Public Class TableTests
     End Sub
 
     <Fact>
-    Public Sub GameIsOverWhenTheMoneyLeftIsUnderTheLowestBet()
+    Public Sub GameOverTurnsEveryButtonOffUntilGameNew()
         AtTable(Sub(table As PlayingField)
                         table.lblMoney.Text = "5"
-                        Stack(table.BJ.Game, 10, 10, 6, 7, 10)
+                        Stack(table.BJ.Game, 10, 10, 6, 7)
                         table.btnDeal.PerformClick()
-                        Dim message As String = AnswerMessage(DialogResult.OK, Sub() table.btnHit.PerformClick())
-                        Assert.Equal("Game Over!", message)
+                        Assert.Equal("Game Over!", AnswerMessage(DialogResult.OK, Sub() table.btnSurrender.PerformClick()))
+                        For Each button As Button In {table.btnDeal, table.btnBetUp, table.btnBetDown, table.btnResetBet, table.btnHit, table.btnStand}
+                            Assert.False(button.Enabled, button.Text)
+                        Next
+
+                        ' New gives the money back, and the bet that was lowered to the money plays on.
+                        table.MenuItem5.PerformClick()
+                        Assert.Equal("$1,000.00", table.lblMoney2.Text)
+                        Stack(table.BJ.Game, 11, 12, 9, 1, 13, 13, 8, 1)
+                        Assert.Null(AnswerMessage(DialogResult.OK, Sub() table.btnDeal.PerformClick()))
+                        Assert.Equal("$997.50", table.lblMoney2.Text)
+                        Assert.True(table.btnDeal.Enabled)
+
+                        ' A hand that ends on the deal itself leaves the deal and bet buttons off.
+                        table.lblMoney.Text = "5"
+                        Assert.Equal("Game Over!", AnswerMessage(DialogResult.OK, Sub() table.btnDeal.PerformClick()))
                         Assert.False(table.btnDeal.Enabled)
+                        Assert.False(table.btnBetUp.Enabled)
                     End Sub)
     End Sub
 
