@@ -112,19 +112,7 @@ Public Class Blackjack
             ' card.
             If Not DealerLateCard2 Then
                 ' Passing 1 counts the face-down hole card as well.
-                If DealerTotal(1) = 21 Then
-                    DealerCards(1).Visible = True
-                    If PlayerTotal() = 21 Then
-                        Payout = 2 * Bet
-                        HandOver = True
-                        RaiseEvent HandComplete(Payout)
-                    Else
-                        Payout = Bet
-                        HandOver = True
-                        RaiseEvent HandComplete(Payout)
-
-                    End If
-                End If
+                If DealerTotal(1) = 21 Then SettleInsurance()
 
                 ' Insurance is cleared once the peek is settled, so it holds nothing after this
                 ' call.
@@ -148,6 +136,16 @@ Public Class Blackjack
             End If
 
         End If
+    End Sub
+    ''' <summary>
+    ''' Settles an insured hand against a dealer 21, at the peek or after the late card.
+    ''' </summary>
+    Private Sub SettleInsurance()
+        DealerCards(1).Visible = True
+        Payout = Bet
+        If PlayerTotal() = 21 Then Payout = 2 * Bet
+        HandOver = True
+        RaiseEvent HandComplete(Payout)
     End Sub
     ''' <summary>
     ''' The shoe is only flagged here. The shuffle waits for the next Deal so the hand in play keeps
@@ -400,12 +398,7 @@ Public Class Blackjack
             DealerCards(1).Visible = True
             AddHistory(c, "Dlr")
             ' Insurance is settled as the peek settles it when the late card makes 21.
-            If Insurance > 0 And DealerTotal(1) = 21 Then
-                Payout = Bet
-                If PlayerTotal() = 21 Then Payout = 2 * Bet
-                HandOver = True
-                RaiseEvent HandComplete(Payout)
-            End If
+            If Insurance > 0 And DealerTotal(1) = 21 Then SettleInsurance()
         End If
         ' The dealer turns the hole card up when it plays.
         If Not HandOver Then DealerCards(1).Visible = True
