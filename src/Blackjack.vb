@@ -287,9 +287,14 @@ Public Class Blackjack
                     DealerCards(1).Visible = True
                 Else
                     ' When both sides have 21 and an ace is showing, the hand stays open until
-                    ' Insure settles it.
+                    ' Insure settles it. With a ten showing it is a push.
                     If DealerCards(0).PointValue = 1 Then
                         RaiseEvent OfferInsurance()
+                    Else
+                        Payout = Bet
+                        DealerCards(1).Visible = True
+                        HandOver = True
+                        RaiseEvent HandComplete(Payout)
                     End If
                 End If
             End If
@@ -308,8 +313,9 @@ Public Class Blackjack
                     RaiseEvent OfferInsurance()
                 End If
             Else
-                ' The hole card does not exist yet, so Stand settles the insurance in this mode.
-                If DealerLateCard2 And DealerCards(0).PointValue = 1 Then
+                ' Insurance is offered on every ace, so the offer does not give the hole card away.
+                ' Under the late-card rule Stand settles it after the late card.
+                If DealerCards(0).PointValue = 1 Then
                     RaiseEvent OfferInsurance()
 
                 End If

@@ -40,12 +40,12 @@ Public Class Deck
             cc = rnd1.Next(0, 52)           ' Get some more random numbers
         Next
 
-        ' Each pass fixes position cc, working down from 51. Random.Next(0, 0) returns 0, so the
-        ' final pass at cc 0 is valid.
+        ' Each pass fixes position cc, working down from 51. The upper bound of Next is exclusive,
+        ' so cc + 1 lets the card already at cc stay there.
         cc = 51
         Do While cc >= 0
             ' Get a random card
-            RemoveCard = rnd1.Next(0, cc)
+            RemoveCard = rnd1.Next(0, cc + 1)
 
 
             OrderSave(cc) = Order(RemoveCard)  'Set to remove card

@@ -1,6 +1,8 @@
 Public Class Options
 
   Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+    ' Cancel puts the boxes back to the current settings for the next visit.
+    Options_Load(sender, e)
     PlayingField.Visible = True
     Me.Visible = False
   End Sub
@@ -24,7 +26,7 @@ Public Class Options
 
   ''' <summary>
   ''' Load runs only on first show; since the form is only hidden, later visits keep the last
-  ''' choices, even cancelled ones.
+  ''' saved choices, because Cancel runs it again.
   ''' </summary>
   Private Sub Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ' load the comboboxes with what is currently set

@@ -47,6 +47,8 @@ Public Class PlayingField
         ' lblInfo must be cleared before ShowCards. Otherwise SetButtons still sees the insurance
         ' prompt and will not re-enable the play buttons.
         BJ.Insure(True)
+        ' No move has been made yet, so the book's move for the first two cards is looked up again.
+        needaction = True
         ShowCards()
     End Sub
 
@@ -55,6 +57,7 @@ Public Class PlayingField
         btnInsNo.Visible = False
         lblInfo.Text = ""
         BJ.Insure(False)
+        needaction = True
         ShowCards()
     End Sub
 
@@ -462,9 +465,9 @@ Public Class PlayingField
         ' assist text.
         Assist()
         If BJ.HandOver Then
-            If BJ.Payout > 0 Then
-                ' The payout includes the stake. More than the bet is a win. Above 0 but not more
-                ' than the bet is a push.
+            If BJ.Payout >= BJ.Bet Then
+                ' The payout includes the stake. More than the bet is a win and the bet itself a
+                ' push. Less, as after a surrender, is a loss.
                 If BJ.Payout > BJ.Bet Then
                     lblInfo.Text = "You Win"
                 Else

@@ -73,6 +73,11 @@ Public Class BlackjackTests
         Assert.True(natural.HandOver)
         Assert.Equal(22.0, natural.Payout)
 
+        Dim push As Blackjack = Table(1, 10, 13, 1)
+        push.Deal(10)
+        Assert.True(push.HandOver)
+        Assert.Equal(10.0, push.Payout)
+
         Dim late As Blackjack = Table(1, 10, 13, 1)
         late.DealerLateCard2 = True
         late.Deal(10)
@@ -172,6 +177,21 @@ Public Class BlackjackTests
         bj.Stand()
         Assert.Equal(21, bj.DealerTotal())
         Assert.Equal(0.0, bj.Payout)
+    End Sub
+
+    <Fact>
+    Public Sub ShuffleCanLeaveACardInItsPlace()
+        ' About one shuffle in three keeps some card where it was; a shuffle that never can is not
+        ' fair.
+        Dim kept As Boolean = False
+        For i As Integer = 1 To 40
+            Dim deck As New Deck
+            deck.Shuffle()
+            For r As Integer = 0 To 51
+                If deck.Order(r) = r Then kept = True
+            Next
+        Next
+        Assert.True(kept)
     End Sub
 
     <Fact>

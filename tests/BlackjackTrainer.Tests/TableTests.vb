@@ -115,6 +115,7 @@ Public Class TableTests
                         Stack(table.BJ.Game, 10, 10, 6, 7)
                         table.btnDeal.PerformClick()
                         table.btnSurrender.PerformClick()
+                        Assert.Equal("You Lose", table.lblInfo.Text)
                         Assert.Equal("$997.50", table.lblMoney2.Text)
                     End Sub)
     End Sub
@@ -134,6 +135,17 @@ Public Class TableTests
                         Assert.True(table.BJ.DealerCards(1).Visible)
                         Assert.Equal("$997.50", table.lblMoney2.Text)
                         Assert.True(table.btnDeal.Enabled)
+
+                        ' Every ace is offered insurance, not only one over a 21.
+                        table.MenuItem5.PerformClick()
+                        table.FE.Assist = "Show Basic"
+                        Stack(table.BJ.Game, 10, 1, 9, 7)
+                        table.btnDeal.PerformClick()
+                        Assert.Contains("Insurance?", table.lblInfo.Text)
+                        table.btnInsNo.PerformClick()
+                        Assert.False(table.BJ.HandOver)
+                        Assert.Equal("You Should:" & Environment.NewLine & "Stand", table.lblInfo.Text)
+                        Assert.True(table.btnHit.Enabled)
                     End Sub)
     End Sub
 
