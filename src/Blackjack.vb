@@ -391,9 +391,9 @@ Public Class Blackjack
         End If
 
         Dim c As Card
-        Dim i, dtot As Integer
+        Dim i, slot As Integer
 
-        dtot = 0
+        slot = 0
 
         ' Under the late-card rule the dealer's second card is drawn only now, and only if the
         ' hand is still open.
@@ -414,24 +414,24 @@ Public Class Blackjack
             c = Game.Draw()
             c.Visible = True
 
-            ' Dealer draws start at slot 2. dtot is reused to hold the last slot filled, and it
-            ' stays 0 if no card was drawn.
+            ' Dealer draws start at slot 2. slot holds the last slot filled, and it stays 0 if no
+            ' card was drawn.
             For i = 2 To 20
                 If DealerCards(i) Is Nothing Then
-                    dtot = i
+                    slot = i
                     Exit For
                 End If
             Next i
 
-            DealerCards(dtot) = c
+            DealerCards(slot) = c
 
             AddHistory(c, "Dlr")
 
         Loop
 
-        ' A two-card 17 that contains a 6 can only be ace and 6, so it is soft. dtot = 0 limits
+        ' A two-card 17 that contains a 6 can only be ace and 6, so it is soft. slot = 0 limits
         ' this rule to the dealer's first two cards.
-        If DealerHitSoft17 And Not HandOver And dtot = 0 And DealerTotal() = 17 AndAlso (DealerCards(0).PointValue = 6 Or DealerCards(1).PointValue = 6) Then
+        If DealerHitSoft17 And Not HandOver And slot = 0 And DealerTotal() = 17 AndAlso (DealerCards(0).PointValue = 6 Or DealerCards(1).PointValue = 6) Then
 
             'Hit the soft 17
             c = Game.Draw()
@@ -439,12 +439,12 @@ Public Class Blackjack
 
             For i = 2 To 20
                 If DealerCards(i) Is Nothing Then
-                    dtot = i
+                    slot = i
                     Exit For
                 End If
             Next i
 
-            DealerCards(dtot) = c
+            DealerCards(slot) = c
 
             AddHistory(c, "Dlr")
 
@@ -455,12 +455,12 @@ Public Class Blackjack
 
                 For i = 2 To 20
                     If DealerCards(i) Is Nothing Then
-                        dtot = i
+                        slot = i
                         Exit For
                     End If
                 Next i
 
-                DealerCards(dtot) = c
+                DealerCards(slot) = c
 
                 AddHistory(c, "Dlr")
 
