@@ -62,7 +62,7 @@ Public Class Card
             If Me.Value > 10 Then
                 Return 10
             Else
-                Return CInt(Me.Value)
+                Return Me.Value
             End If
         End Get
     End Property

@@ -203,7 +203,7 @@ Public Class PlayingField
             Case "Track Deck"
                 Dim passed As Double, count As Double, Aces As Double, Acespassed As Double
                 Dim Decklocation As Double, DeckLeft As Double, CardsLeft As Double
-                Dim i As Integer, theCardValue As Integer
+                Dim i As Integer, CardLocation As Integer
                 passed = 0
                 count = 0
                 Aces = 0
@@ -221,13 +221,13 @@ Public Class PlayingField
                 ' Counts the dealt cards. Point values 9 and 10 add 1, 2 through 8 subtract 1, and
                 ' aces (1) add 1 and are also tallied.
                 For i = 0 To BJ.Game.ShoeLocation - 1
-                    theCardValue = BJ.Game.Order(i)
+                    CardLocation = BJ.Game.Order(i)
                     ' Order(i) is a shoe-wide index. \ 52 picks the deck and Mod 52 the slot in
                     ' that deck's own order, so 107 is deck 2, slot 3.
-                    If BJ.Game.Decks(theCardValue \ 52).Cards(BJ.Game.Decks(theCardValue \ 52).Order(theCardValue Mod 52)).PointValue > 8 Then
+                    If BJ.Game.Decks(CardLocation \ 52).Cards(BJ.Game.Decks(CardLocation \ 52).Order(CardLocation Mod 52)).PointValue > 8 Then
                         passed = passed + 1
-                    ElseIf BJ.Game.Decks(theCardValue \ 52).Cards(BJ.Game.Decks(theCardValue \ 52).Order(theCardValue Mod 52)).PointValue > 1 Then
-                        passed = passed + 1 * -1
+                    ElseIf BJ.Game.Decks(CardLocation \ 52).Cards(BJ.Game.Decks(CardLocation \ 52).Order(CardLocation Mod 52)).PointValue > 1 Then
+                        passed = passed - 1
                     Else
                         passed = passed + 1
                         Acespassed = Acespassed + 1
@@ -235,11 +235,11 @@ Public Class PlayingField
                 Next
                 ' Same count over the cards still in the shoe.
                 For i = BJ.Game.ShoeLocation To BJ.Decks * 52 - 1
-                    theCardValue = BJ.Game.Order(i)
-                    If BJ.Game.Decks(theCardValue \ 52).Cards(BJ.Game.Decks(theCardValue \ 52).Order(theCardValue Mod 52)).PointValue > 8 Then
+                    CardLocation = BJ.Game.Order(i)
+                    If BJ.Game.Decks(CardLocation \ 52).Cards(BJ.Game.Decks(CardLocation \ 52).Order(CardLocation Mod 52)).PointValue > 8 Then
                         count = count + 1
-                    ElseIf BJ.Game.Decks(theCardValue \ 52).Cards(BJ.Game.Decks(theCardValue \ 52).Order(theCardValue Mod 52)).PointValue > 1 Then
-                        count = count + 1 * -1
+                    ElseIf BJ.Game.Decks(CardLocation \ 52).Cards(BJ.Game.Decks(CardLocation \ 52).Order(CardLocation Mod 52)).PointValue > 1 Then
+                        count = count - 1
                     Else
                         count = count + 1
                         Aces = Aces + 1
@@ -503,18 +503,16 @@ Public Class PlayingField
     ''' </summary>
     Sub SetButtons(ByVal TrueToDeal As Boolean)
         If lblInfo.Text.Contains("Insur") Then Exit Sub
-        Dim B As Boolean
-        B = TrueToDeal
-        btnDeal.Enabled = B
-        btnBetUp.Enabled = B
-        btnBetDown.Enabled = B
-        btnResetBet.Enabled = B
-        btnHit.Enabled = Not B
-        btnStand.Enabled = Not B
-        If B Then
-            btnDblDown.Enabled = Not B
-            btnSplit.Enabled = Not B
-            btnSurrender.Enabled = Not B
+        btnDeal.Enabled = TrueToDeal
+        btnBetUp.Enabled = TrueToDeal
+        btnBetDown.Enabled = TrueToDeal
+        btnResetBet.Enabled = TrueToDeal
+        btnHit.Enabled = Not TrueToDeal
+        btnStand.Enabled = Not TrueToDeal
+        If TrueToDeal Then
+            btnDblDown.Enabled = Not TrueToDeal
+            btnSplit.Enabled = Not TrueToDeal
+            btnSurrender.Enabled = Not TrueToDeal
         Else
             ' The TEO case needs a hand 0 total above 9 and below 12, so 10 or 11.
             btnDblDown.Enabled = (Not BJ.HandOver And BJ.DoubleDownAny) Or (BJ.DoubleDownTEO And BJ.PlayerTotal(0) > 9 And BJ.PlayerTotal(0) < 12)
