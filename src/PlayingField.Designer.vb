@@ -39,7 +39,7 @@ Partial Class PlayingField
         Me.lblBet2 = New System.Windows.Forms.Label
         Me.lblt2 = New System.Windows.Forms.Label
         Me.btnBetUp = New System.Windows.Forms.Button
-        Me.btnBetDown = New System.Windows.Forms.Button
+        Me.btnBetUpFive = New System.Windows.Forms.Button
         Me.btnDeal = New System.Windows.Forms.Button
         Me.btnHit = New System.Windows.Forms.Button
         Me.btnStand = New System.Windows.Forms.Button
@@ -208,13 +208,13 @@ Partial Class PlayingField
         Me.btnBetUp.TabIndex = 11
         Me.btnBetUp.Text = "25"
         '
-        'btnBetDown
+        'btnBetUpFive
         '
-        Me.btnBetDown.Location = New System.Drawing.Point(211, 225)
-        Me.btnBetDown.Name = "btnBetDown"
-        Me.btnBetDown.Size = New System.Drawing.Size(25, 16)
-        Me.btnBetDown.TabIndex = 12
-        Me.btnBetDown.Text = "5"
+        Me.btnBetUpFive.Location = New System.Drawing.Point(211, 225)
+        Me.btnBetUpFive.Name = "btnBetUpFive"
+        Me.btnBetUpFive.Size = New System.Drawing.Size(25, 16)
+        Me.btnBetUpFive.TabIndex = 12
+        Me.btnBetUpFive.Text = "5"
         '
         'btnDeal
         '
@@ -594,7 +594,7 @@ Partial Class PlayingField
         Me.Controls.Add(Me.btnStand)
         Me.Controls.Add(Me.btnHit)
         Me.Controls.Add(Me.btnDeal)
-        Me.Controls.Add(Me.btnBetDown)
+        Me.Controls.Add(Me.btnBetUpFive)
         Me.Controls.Add(Me.btnBetUp)
         Me.Controls.Add(Me.lblBet)
         Me.Controls.Add(Me.lblBet2)
@@ -624,7 +624,7 @@ Partial Class PlayingField
     Friend WithEvents lblBet2 As System.Windows.Forms.Label
     Friend WithEvents lblt2 As System.Windows.Forms.Label
     Friend WithEvents btnBetUp As System.Windows.Forms.Button
-    Friend WithEvents btnBetDown As System.Windows.Forms.Button
+    Friend WithEvents btnBetUpFive As System.Windows.Forms.Button
     Friend WithEvents btnDeal As System.Windows.Forms.Button
     Friend WithEvents btnHit As System.Windows.Forms.Button
     Friend WithEvents btnStand As System.Windows.Forms.Button

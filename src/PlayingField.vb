@@ -32,7 +32,7 @@ Public Class PlayingField
         btnDblDown.Enabled = False
         btnDeal.Enabled = False
         btnBetUp.Enabled = False
-        btnBetDown.Enabled = False
+        btnBetUpFive.Enabled = False
         btnResetBet.Enabled = False
     End Sub
     Private Sub btnInsYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsYes.Click
@@ -489,7 +489,7 @@ Public Class PlayingField
             If CDbl(lblMoney.Text) < 5 Then
                 btnDeal.Enabled = False
                 btnBetUp.Enabled = False
-                btnBetDown.Enabled = False
+                btnBetUpFive.Enabled = False
                 btnResetBet.Enabled = False
                 MessageBox.Show("Game Over!")
             End If
@@ -505,7 +505,7 @@ Public Class PlayingField
         If lblInfo.Text.Contains("Insur") Then Exit Sub
         btnDeal.Enabled = TrueToDeal
         btnBetUp.Enabled = TrueToDeal
-        btnBetDown.Enabled = TrueToDeal
+        btnBetUpFive.Enabled = TrueToDeal
         btnResetBet.Enabled = TrueToDeal
         btnHit.Enabled = Not TrueToDeal
         btnStand.Enabled = Not TrueToDeal
@@ -720,7 +720,7 @@ Public Class PlayingField
         End If
     End Sub
 
-    Private Sub btnBetDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBetDown.Click
+    Private Sub btnBetUpFive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBetUpFive.Click
         ' Adds 5 to the bet, but only if the result stays within the money.
         If CDbl(lblBet.Text) + 5 > CDbl(lblMoney.Text) Then Exit Sub
         lblBet.Text = CDbl(lblBet.Text) + 5
@@ -779,7 +779,7 @@ Public Class PlayingField
             btnSplit.Location = New Point(460, 180)
             btnStand.Location = New Point(460, 220)
             btnBetUp.Location = New Point(460, 260)
-            btnBetDown.Location = New Point(515, 260)
+            btnBetUpFive.Location = New Point(515, 260)
             btnResetBet.Location = New Point(570, 260)
             lblt1.Location = New Point(460, 300)
             lblMoney2.Location = New Point(500, 300)
@@ -794,7 +794,7 @@ Public Class PlayingField
             btnHit.Location = New Point(140, 450)
             btnStand.Location = New Point(270, 450)
             btnBetUp.Location = New Point(420, 400)
-            btnBetDown.Location = New Point(420, 450)
+            btnBetUpFive.Location = New Point(420, 450)
             btnResetBet.Location = New Point(420, 500)
             lblt1.Location = New Point(10, 500)
             lblMoney2.Location = New Point(100, 500)

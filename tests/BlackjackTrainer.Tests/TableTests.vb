@@ -21,7 +21,7 @@ Public Class TableTests
                         Assert.Equal("$1,000.00", seen.lblMoney2.Text)
                         Assert.Equal("$5.00", seen.lblBet2.Text)
                         Assert.True(seen.btnDeal.Enabled)
-                        For Each button As Button In {seen.btnDeal, seen.btnHit, seen.btnStand, seen.btnDblDown, seen.btnSplit, seen.btnSurrender, seen.btnBetUp, seen.btnBetDown, seen.btnResetBet}
+                        For Each button As Button In {seen.btnDeal, seen.btnHit, seen.btnStand, seen.btnDblDown, seen.btnSplit, seen.btnSurrender, seen.btnBetUp, seen.btnBetUpFive, seen.btnResetBet}
                             Assert.True(seen.ClientRectangle.Contains(button.Bounds), button.Text)
                         Next
                     End Sub)
@@ -33,7 +33,7 @@ Public Class TableTests
                         table.btnBetUp.PerformClick()
                         Assert.Equal("$25.00", table.lblBet2.Text)
                         table.btnBetUp.PerformClick()
-                        table.btnBetDown.PerformClick()
+                        table.btnBetUpFive.PerformClick()
                         Assert.Equal("$55.00", table.lblBet2.Text)
                         table.btnResetBet.PerformClick()
                         Assert.Equal("$5.00", table.lblBet2.Text)
@@ -127,7 +127,7 @@ Public Class TableTests
                         table.btnDeal.PerformClick()
                         Assert.Contains("Insurance?", table.lblInfo.Text)
                         Assert.True(table.btnInsYes.Visible)
-                        For Each button As Button In {table.btnHit, table.btnDeal, table.btnBetUp, table.btnBetDown, table.btnResetBet}
+                        For Each button As Button In {table.btnHit, table.btnDeal, table.btnBetUp, table.btnBetUpFive, table.btnResetBet}
                             Assert.False(button.Enabled, button.Text)
                         Next
                         table.btnInsYes.PerformClick()
@@ -241,7 +241,7 @@ Public Class TableTests
                         Stack(table.BJ.Game, 10, 10, 6, 7)
                         table.btnDeal.PerformClick()
                         Assert.Equal("Game Over!", AnswerMessage(DialogResult.OK, Sub() table.btnSurrender.PerformClick()))
-                        For Each button As Button In {table.btnDeal, table.btnBetUp, table.btnBetDown, table.btnResetBet, table.btnHit, table.btnStand}
+                        For Each button As Button In {table.btnDeal, table.btnBetUp, table.btnBetUpFive, table.btnResetBet, table.btnHit, table.btnStand}
                             Assert.False(button.Enabled, button.Text)
                         Next
 
